@@ -1,0 +1,60 @@
+<Collection("UI")>
+Public Class SettingsTests
+    Private ReadOnly ui As UiThread
+
+    Public Sub New(ByVal ui As UiThread)
+        Me.ui = ui
+    End Sub
+
+    <Fact>
+    Public Sub ApplyStoresTheOptionsAndFormReadsThemBack()
+        ui.Run(Sub()
+                   With My.Forms.settings
+                       .Show()
+                       .ftp_host.Text = "ftp.example.org"
+                       .ftp_user.Text = "benutzer"
+                       .ftp_pass.Text = "geheim"
+                       .ftp_dir.Text = "bilder"
+                       .ftp_url.Text = "http://www.example.org/bilder"
+                       .pic_format_gif.Checked = True
+                       .pic_filename.Text = "bild_[time]"
+                       .general_opa.Value = 55
+                       .as_waittime.Value = 30000
+                       .ih_usebbcode.Checked = True
+                       .Button1.PerformClick()
+                       .Close()
+                   End With
+                   With My.Forms.Form1
+                       Assert.Equal("ftp://ftp.example.org/", .ftp_host)
+                       Assert.Equal("benutzer", .ftp_user)
+                       Assert.Equal("geheim", .ftp_pass)
+                       Assert.Equal("bilder/", .ftp_dir)
+                       Assert.Equal("http://www.example.org/bilder/", .ftp_url)
+                       Assert.Equal("GIF", .pic_format)
+                       Assert.Equal("bild_[time]", .pic_filename)
+                       Assert.Equal(55.0, .general_opa)
+                       Assert.Equal(0.55, .Opacity, 2)
+                       Assert.Equal(30000, .as_waittime)
+                       Assert.True(.ih_usebbcode)
+                   End With
+                   My.Forms.settings.Show()
+                   Assert.Equal(30000D, My.Forms.settings.as_waittime.Value)
+                   Assert.True(My.Forms.settings.pic_format_gif.Checked)
+                   My.Forms.settings.Close()
+               End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub FileNamePickWritesBothTextsIntoTheOptions()
+        ui.Run(Sub()
+                   My.Forms.settings.pic_filename.Text = "alt_[time]"
+                   My.Forms.filenamepick.Show()
+                   Assert.Equal("alt_[time]", My.Forms.filenamepick.pic_filename.Text)
+                   My.Forms.filenamepick.pic_filename.Text = "neu_[time]"
+                   My.Forms.filenamepick.pic_dateformat.Text = "HH-mm-ss"
+                   My.Forms.filenamepick.Button1.PerformClick()
+                   Assert.Equal("neu_[time]", My.Forms.settings.pic_filename.Text)
+                   Assert.Equal("HH-mm-ss", My.Forms.settings.pic_dateformat.Text)
+               End Sub)
+    End Sub
+End Class

@@ -1,0 +1,55 @@
+Imports System.Threading
+
+'Alle Formulare der Tests leben auf einem Thread mit Nachrichtenschleife, wie im Programm.
+Public Class UiThread
+    Implements IDisposable
+    Private ctl As Control
+    Public ReadOnly Temp As String = IO.Path.Combine(IO.Path.GetTempPath(), "SimpleShot.Tests." & Guid.NewGuid().ToString("N"))
+
+    Public Sub New()
+        IO.Directory.CreateDirectory(Temp)
+        Dim ready As New ManualResetEvent(False)
+        Dim t As New Thread(Sub()
+                                ctl = New Control()
+                                ctl.CreateControl()
+                                Dim h As IntPtr = ctl.Handle
+                                ready.Set()
+                                Application.Run()
+                            End Sub)
+        t.SetApartmentState(ApartmentState.STA)
+        t.IsBackground = True
+        t.Start()
+        ready.WaitOne()
+        'Form1 liest beim Start (loadSettings) die Einstellungen
+        Run(Sub() My.Forms.Form1.Handle.ToString())
+        WaitFor(Function() Not My.Forms.Form1.loadSettings.Enabled)
+    End Sub
+
+    Public Sub Run(ByVal action As Action)
+        ctl.Invoke(action)
+    End Sub
+
+    Public Function WaitFor(ByVal condition As Func(Of Boolean), Optional ByVal seconds As Integer = 10) As Boolean
+        Dim ende As DateTime = DateTime.Now.AddSeconds(seconds)
+        Do
+            Dim ok As Boolean
+            Run(Sub() ok = condition())
+            If ok Then Return True
+            If DateTime.Now > ende Then Return False
+            Thread.Sleep(50)
+        Loop
+    End Function
+
+    Public Sub Dispose() Implements IDisposable.Dispose
+        Run(Sub() Application.ExitThread())
+        Try
+            IO.Directory.Delete(Temp, True)
+        Catch
+        End Try
+    End Sub
+End Class
+
+<CollectionDefinition("UI")>
+Public Class UiCollection
+    Implements ICollectionFixture(Of UiThread)
+End Class
