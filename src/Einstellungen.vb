@@ -22,13 +22,13 @@ Module Einstellungen
             .pic_dateformat = Lese("pic_dateformat", "yyyy-MM-dd_HH-mm-ss")
             .pic_showtime = CBool(Lese("pic_showtime", "False"))
             .pic_copy2clipboard = CBool(Lese("pic_copy2clipboard", "False"))
-            .general_autoup = CBool(Lese("general_autoup", "False"))
+            .general_autoup = .ftp_enabled AndAlso CBool(Lese("general_autoup", "False"))
             .general_opa = CDbl(Lese("general_opa", "40"))
             .general_color = Lese("general_color", "0,0,190")
             .as_waittime = CInt(Lese("as_waittime", "15000"))
             .Timer1.Interval = .as_waittime
             .ih_copyafterup = CBool(Lese("ih_copyafterup", "True"))
-            .ih_autoup = CBool(Lese("ih_autoup", "False"))
+            .ih_autoup = .ftp_enabled AndAlso CBool(Lese("ih_autoup", "False"))
             .ih_usebbcode = CBool(Lese("ih_usebbcode", "False"))
         End With
     End Sub

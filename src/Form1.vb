@@ -260,10 +260,12 @@ Public Class Form1
         Catch ex As Exception
             MsgBox("Konnte keine Verbindung zum Internet herstellen." & Chr(13) & Chr(10) & "FTP Funktion deaktiviert." & Chr(13) & Chr(10) & "ImageHoster-Funktion deaktiviert.")
             'disable ftp upload and ih funs
+            Me.Invoke(New MethodInvoker(Sub()
             settings.TabControl1.TabPages.Remove(settings.TabControl1.TabPages(4))
             settings.TabControl1.TabPages.Remove(settings.TabControl1.TabPages(2))
             ftp_enabled = False
             settings.general_autoup.Enabled = False
+            End Sub))
             general_autoup = False
             ih_autoup = False
 
@@ -363,7 +365,7 @@ Public Class Form1
         Dim intOffset As Integer = FileStreamObject.Read(TheFile, 0, FileStreamObject.Length)
         AppReqStream.Write(TheFile, 0, FileStreamObject.Length)
         FileStreamObject.Close()
-        HTTPRequestObject.GetResponse()
+        HTTPRequestObject.GetResponse().Close()
         AppReqStream.Close()
         If ih_copyafterup = True Then
             Clipboard.Clear()

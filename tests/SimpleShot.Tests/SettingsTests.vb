@@ -11,7 +11,7 @@ Public Class SettingsTests
         ui.Run(Sub()
                    With My.Forms.settings
                        .Show()
-                       .ftp_host.Text = "ftp.example.org"
+                       .ftp_host.Text = "a.de"
                        .ftp_user.Text = "benutzer"
                        .ftp_pass.Text = "geheim"
                        .ftp_dir.Text = "bilder"
@@ -25,7 +25,7 @@ Public Class SettingsTests
                        .Close()
                    End With
                    With My.Forms.Form1
-                       Assert.Equal("ftp://ftp.example.org/", .ftp_host)
+                       Assert.Equal("ftp://a.de/", .ftp_host)
                        Assert.Equal("benutzer", .ftp_user)
                        Assert.Equal("geheim", .ftp_pass)
                        Assert.Equal("bilder/", .ftp_dir)
@@ -40,6 +40,10 @@ Public Class SettingsTests
                    My.Forms.settings.Show()
                    Assert.Equal(30000D, My.Forms.settings.as_waittime.Value)
                    Assert.True(My.Forms.settings.pic_format_gif.Checked)
+                   'Ein leerer Host bleibt leer
+                   My.Forms.settings.ftp_host.Text = ""
+                   My.Forms.settings.Button1.PerformClick()
+                   Assert.Equal("", My.Forms.Form1.ftp_host)
                    My.Forms.settings.Close()
                End Sub)
     End Sub

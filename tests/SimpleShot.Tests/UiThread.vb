@@ -4,10 +4,13 @@ Imports System.Threading
 Public Class UiThread
     Implements IDisposable
     Private ctl As Control
-    Public ReadOnly Temp As String = IO.Path.Combine(IO.Path.GetTempPath(), "SimpleShot.Tests." & Guid.NewGuid().ToString("N"))
+    Public ReadOnly Temp As String = Path.Combine(Path.GetTempPath(), "SimpleShot.Tests." & Guid.NewGuid().ToString("N"))
+    'Der Stand-in des Webservers wird, wie beim Benutzer, als HTTP-Proxy erreicht
+    Public ReadOnly ShotSitePort As Integer = Server.FreePort()
 
     Public Sub New()
-        IO.Directory.CreateDirectory(Temp)
+        Directory.CreateDirectory(Temp)
+        Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & ShotSitePort)
         Dim ready As New ManualResetEvent(False)
         Dim t As New Thread(Sub()
                                 ctl = New Control()
@@ -43,7 +46,7 @@ Public Class UiThread
     Public Sub Dispose() Implements IDisposable.Dispose
         Run(Sub() Application.ExitThread())
         Try
-            IO.Directory.Delete(Temp, True)
+            Directory.Delete(Temp, True)
         Catch
         End Try
     End Sub
