@@ -112,9 +112,9 @@ Public Class settings
 
     Private Sub Button1_Click_1(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         On Error Resume Next
-        ' On Error Resume Next skips any check that throws. An empty field makes Substring(-1)
-        ' throw, so it stays empty.
-        If ftp_host.Text.Substring(ftp_host.Text.Length - 1) <> "/" Then ftp_host.Text += "/"
+        ' On Error Resume Next: when Substring(-1) throws in an If's condition for an empty field,
+        ' its Then part still runs, so an empty directory or URL becomes "/". An empty host stays empty.
+        If ftp_host.Text <> "" AndAlso ftp_host.Text.Substring(ftp_host.Text.Length - 1) <> "/" Then ftp_host.Text += "/"
         If ftp_dir.Text.Substring(ftp_dir.Text.Length - 1) <> "/" Then ftp_dir.Text += "/"
         If ftp_url.Text.Substring(ftp_url.Text.Length - 1) <> "/" Then ftp_url.Text += "/"
         If ftp_host.Text <> "" AndAlso Not ftp_host.Text.StartsWith("ftp://") Then ftp_host.Text = "ftp://" + ftp_host.Text
