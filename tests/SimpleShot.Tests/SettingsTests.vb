@@ -49,6 +49,20 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub WithNothingStoredACaptureLandsInTheHomeFolder()
+        ui.Run(Sub()
+                   If GetAllSettings("SimpleShot", "Einstellungen") IsNot Nothing Then DeleteSetting("SimpleShot")
+                   ReadSettings()
+                   My.Forms.Form1.ScreenNow()
+                   Dim pfad As String = My.Forms.Form1.LastScreenPath
+                   Assert.Equal(Environment.GetEnvironmentVariable("HOME"), Path.GetDirectoryName(pfad))
+                   Assert.Matches("^SimpleShot_\d{4}-\d\d-\d\d_\d\d-\d\d-\d\d\.png$", Path.GetFileName(pfad))
+                   Assert.True(File.Exists(pfad))
+                   Assert.Equal(0.4, My.Forms.Form1.Opacity, 2)
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub FileNamePickWritesBothTextsIntoTheOptions()
         ui.Run(Sub()
                    My.Forms.settings.pic_filename.Text = "alt_[time]"

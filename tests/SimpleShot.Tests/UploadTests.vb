@@ -67,6 +67,7 @@ Public Class UploadTests
 
     <Fact>
     Public Sub CaptureIsUploadedToTheImageHost()
+        Assert.Equal("900150983cd24fb0d6963f7d28e17f72", MD5StringHash("abc"))
         Dim ordner As String = Path.Combine(ui.Temp, "site")
         Using site As Server = Server.ShotSite(ui.ShotSitePort, ordner, "1.0.0.0")
             For Each bbcode As Boolean In {False, True}
@@ -76,6 +77,7 @@ Public Class UploadTests
                                                  f.ih_usebbcode = bbcode
                                              End Sub)
                 Dim name As String = MD5StringHash(pfad) & ".png"
+                Assert.Matches("^[0-9a-f]{32}\.png$", name)
                 Dim adresse As String = "http://img.shotsite.example/" & name
                 If bbcode Then adresse = "[IMG]" & adresse & "[/IMG]"
                 Assert.True(ui.WaitFor(Function() Clipboard.GetText() = adresse), site.Output)
