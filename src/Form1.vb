@@ -252,9 +252,15 @@ Public Class Form1
                     Dim downloadUri As Uri = Nothing
                     If Uri.TryCreate(result(2), UriKind.Absolute, downloadUri) AndAlso _
                        (downloadUri.Scheme = Uri.UriSchemeHttp OrElse downloadUri.Scheme = Uri.UriSchemeHttps) Then
-                        System.Diagnostics.Process.Start(downloadUri.AbsoluteUri)
+                        Try
+                            System.Diagnostics.Process.Start(downloadUri.AbsoluteUri)
+                        Catch startFehler As System.ComponentModel.Win32Exception
+                            System.Diagnostics.Process.Start("xdg-open", downloadUri.AbsoluteUri)
+                        End Try
                     End If
+                    Me.Invoke(New MethodInvoker(Sub()
                     End
+                    End Sub))
                 End If
             End If
         Catch ex As Exception

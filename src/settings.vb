@@ -74,6 +74,9 @@ Public Class settings
             pic_showtime.Checked = Form1.pic_showtime
 
             general_autoup.Checked = Form1.general_autoup
+            ih_copyafterup.Checked = Form1.ih_copyafterup
+            ih_autoup.Checked = Form1.ih_autoup
+            ih_usebbcode.Checked = Form1.ih_usebbcode
             ' general_opa only accepts 5 to 95. A stored value outside that range throws and is
             ' reported by the Catch.
             general_opa.Value = CInt(Form1.general_opa)

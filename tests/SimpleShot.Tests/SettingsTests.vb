@@ -49,6 +49,28 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub OptionsShowAndKeepTheStoredImageHosterChoices()
+        ui.Run(Sub()
+                   Try
+                       SaveSetting("SimpleShot", "Einstellungen", "ih_autoup", "True")
+                       SaveSetting("SimpleShot", "Einstellungen", "ih_usebbcode", "True")
+                       ReadSettings()
+                       My.Forms.settings = Nothing
+                       My.Forms.settings.Show()
+                       Assert.True(My.Forms.settings.ih_autoup.Checked)
+                       Assert.True(My.Forms.settings.ih_usebbcode.Checked)
+                       My.Forms.settings.Button1.PerformClick()
+                       Assert.True(CBool(GetSetting("SimpleShot", "Einstellungen", "ih_autoup")))
+                       Assert.True(CBool(GetSetting("SimpleShot", "Einstellungen", "ih_usebbcode")))
+                   Finally
+                       My.Forms.settings.Close()
+                       SaveSetting("SimpleShot", "Einstellungen", "ih_autoup", "False")
+                       ReadSettings()
+                   End Try
+               End Sub)
+    End Sub
+
+    <Fact>
     Public Sub WithNothingStoredACaptureLandsInTheHomeFolder()
         ui.Run(Sub()
                    If GetAllSettings("SimpleShot", "Einstellungen") IsNot Nothing Then DeleteSetting("SimpleShot")
