@@ -167,6 +167,7 @@ Public Class Form1
     Dim nStartPos As Point
     Dim nDragPos As Point
     Private Sub BeendenToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem.Click
+        NotifyIcon1.Visible = False
         Application.Exit()
     End Sub
 
@@ -259,6 +260,7 @@ Public Class Form1
                         End Try
                     End If
                     Me.Invoke(New MethodInvoker(Sub()
+                    NotifyIcon1.Visible = False
                     End
                     End Sub))
                 End If
@@ -339,6 +341,7 @@ Public Class Form1
     End Sub
 
     Private Sub BeendenToolStripMenuItem1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BeendenToolStripMenuItem1.Click
+        NotifyIcon1.Visible = False
         End
     End Sub
 

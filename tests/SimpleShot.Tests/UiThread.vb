@@ -12,17 +12,24 @@ Public Class UiThread
         Directory.CreateDirectory(Temp)
         Environment.SetEnvironmentVariable("http_proxy", "http://127.0.0.1:" & ShotSitePort)
         Dim ready As New ManualResetEvent(False)
+        Dim startFehler As Exception = Nothing
         Dim t As New Thread(Sub()
-                                ctl = New Control()
-                                ctl.CreateControl()
-                                Dim h As IntPtr = ctl.Handle
+                                Try
+                                    ctl = New Control()
+                                    ctl.CreateControl()
+                                    Dim h As IntPtr = ctl.Handle
+                                Catch ex As Exception
+                                    startFehler = ex
+                                End Try
                                 ready.Set()
-                                Application.Run()
+                                If startFehler Is Nothing Then Application.Run()
                             End Sub)
         t.SetApartmentState(ApartmentState.STA)
         t.IsBackground = True
         t.Start()
         ready.WaitOne()
+        'Ein fehlgeschlagener Start des UI-Threads beendet den Lauf sofort, statt ihn warten zu lassen
+        If startFehler IsNot Nothing Then Runtime.ExceptionServices.ExceptionDispatchInfo.Capture(startFehler).Throw()
         'Form1 liest beim Start (loadSettings) die Einstellungen
         Run(Sub() My.Forms.Form1.Handle.ToString())
         WaitFor(Function() Not My.Forms.Form1.loadSettings.Enabled)
