@@ -104,6 +104,8 @@ Public Class Form1
                 MsgBox("Unülges Bildformat, speichere als BMP...")
                 ende = ".bmp"
             End If
+            mygraphic.Dispose()
+            If pic_copy2clipboard = False Then mybitmap.Dispose()
 
 
         Catch ex As Exception
@@ -120,10 +122,10 @@ Public Class Form1
         Me.Opacity = general_opa / 100
         Me.Cursor = Cursors.Default
 
-        If general_autoup = True Then
+        If general_autoup = True AndAlso ende <> "" Then
             Timer2.Enabled = True
         End If
-        If ih_autoup = True Then
+        If ih_autoup = True AndAlso ende <> "" Then
             Timer3.Enabled = True
         End If
         Return Location & ende
@@ -187,6 +189,8 @@ Public Class Form1
             NotifyIcon1.ShowBalloonTip(1000)
         Catch ex As Exception
             MsgBox(ex.Message)
+            Me.Cursor = Cursors.Default
+            Exit Sub
         End Try
         Me.Cursor = Cursors.Default
         If ftp_copyafterup = True Then
@@ -273,9 +277,9 @@ Public Class Form1
             settings.TabControl1.TabPages.Remove(settings.TabControl1.TabPages(2))
             ftp_enabled = False
             settings.general_autoup.Enabled = False
-            End Sub))
             general_autoup = False
             ih_autoup = False
+            End Sub))
 
         End Try
     End Sub
@@ -317,10 +321,14 @@ Public Class Form1
         usersize.ShowDialog()
     End Sub
     Sub ForceRefresh()
-        ReadSettings()
-        Me.Opacity = general_opa / 100
-        Dim colors() As String = general_color.Split(","c)
-        Me.BackColor = System.Drawing.Color.FromArgb(colors(0), colors(1), colors(2))
+        Try
+            ReadSettings()
+            Me.Opacity = general_opa / 100
+            Dim colors() As String = general_color.Split(","c)
+            Me.BackColor = System.Drawing.Color.FromArgb(colors(0), colors(1), colors(2))
+        Catch ex As Exception
+            MsgBox("Fehler beim laden der Einstellungen: " & Chr(13) & Chr(10) & ex.Message.ToString)
+        End Try
     End Sub
     Private Sub DesktopToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DesktopToolStripMenuItem.Click
         Me.Location = New Point(0, 0)
@@ -365,17 +373,24 @@ Public Class Form1
         filename = filename & LastScreenExtension
         Dim FileStreamObject As New FileStream(LastScreenPath, FileMode.Open)
 
-        Dim HTTPRequestObject As HttpWebRequest = WebRequest.Create("http://www.shotsite.example/imghost/put/index.php?file=" & filename)
-        HTTPRequestObject.Method = "PUT"
-        HTTPRequestObject.ContentLength = FileStreamObject.Length
-        HTTPRequestObject.AllowWriteStreamBuffering = True
-        Dim AppReqStream As Stream = HTTPRequestObject.GetRequestStream()
-        Dim TheFile(FileStreamObject.Length - 1) As Byte
-        Dim intOffset As Integer = FileStreamObject.Read(TheFile, 0, FileStreamObject.Length)
-        AppReqStream.Write(TheFile, 0, FileStreamObject.Length)
-        FileStreamObject.Close()
-        HTTPRequestObject.GetResponse().Close()
-        AppReqStream.Close()
+        Try
+            Dim HTTPRequestObject As HttpWebRequest = WebRequest.Create("http://www.shotsite.example/imghost/put/index.php?file=" & filename)
+            HTTPRequestObject.Method = "PUT"
+            HTTPRequestObject.ContentLength = FileStreamObject.Length
+            HTTPRequestObject.AllowWriteStreamBuffering = True
+            Dim AppReqStream As Stream = HTTPRequestObject.GetRequestStream()
+            Dim TheFile(FileStreamObject.Length - 1) As Byte
+            Dim intOffset As Integer = FileStreamObject.Read(TheFile, 0, FileStreamObject.Length)
+            AppReqStream.Write(TheFile, 0, FileStreamObject.Length)
+            FileStreamObject.Close()
+            HTTPRequestObject.GetResponse().Close()
+            AppReqStream.Close()
+        Catch ex As Exception
+            FileStreamObject.Close()
+            Me.Cursor = Cursors.Default
+            MsgBox(ex.Message)
+            Return ex.Message
+        End Try
         If ih_copyafterup = True Then
             Clipboard.Clear()
             Clipboard.SetText("http://img.shotsite.example/" & filename)
@@ -405,6 +420,7 @@ Public Class Form1
         loadSettings.Enabled = False
         Try
             ReadSettings()
+            ForceRefresh()
         Catch ex As Exception
             MsgBox("Fehler beim laden der Einstellungen: " & Chr(13) & Chr(10) & ex.Message.ToString)
         End Try
@@ -413,7 +429,6 @@ Public Class Form1
             datetimeform.setmypos(Me.Location.X, (Me.Location.Y + Me.Height - 14))
         End If
         Me.Opacity = general_opa / 100
-        ForceRefresh()
         settings.OnlyOneChecked()
     End Sub
 

@@ -85,6 +85,23 @@ Public Class SettingsTests
     End Sub
 
     <Fact>
+    Public Sub UnreadableSettingsAreReportedOnceAndTheProgramGoesOn()
+        Dim laden As Reflection.MethodInfo = GetType(Form1).GetMethod("loadSettings_Tick", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance)
+        Try
+            ui.Run(Sub() SaveSetting("SimpleShot", "Einstellungen", "general_opa", "viel"))
+            Assert.Equal(1, ui.CloseMessages(Sub() laden.Invoke(My.Forms.Form1, New Object() {Nothing, EventArgs.Empty})))
+            'Auch das Schließen der Optionen liest die Einstellungen
+            ui.Run(Sub() My.Forms.settings.Show())
+            Assert.Equal(1, ui.CloseMessages(Sub() My.Forms.settings.Close()))
+        Finally
+            ui.Run(Sub()
+                       SaveSetting("SimpleShot", "Einstellungen", "general_opa", "40")
+                       ReadSettings()
+                   End Sub)
+        End Try
+    End Sub
+
+    <Fact>
     Public Sub FileNamePickWritesBothTextsIntoTheOptions()
         ui.Run(Sub()
                    My.Forms.settings.pic_filename.Text = "alt_[time]"

@@ -50,6 +50,23 @@ Public Class UiThread
         Loop
     End Function
 
+    'Führt action auf dem UI-Thread aus, schließt jede Meldung (MsgBox), die sie zeigt, und gibt deren
+    'Zahl zurück; eine Ausnahme aus action geht an den Test
+    Public Function CloseMessages(ByVal action As Action) As Integer
+        Dim lauf As Task = Task.Run(Sub() Run(action))
+        Dim geschlossen As New List(Of Form)
+        Dim meldung As Form = Nothing
+        Do While WaitFor(Function()
+                             meldung = Application.OpenForms.Cast(Of Form).FirstOrDefault(Function(f) f.GetType().Name = "MessageBoxForm" AndAlso Not geschlossen.Contains(f))
+                             Return meldung IsNot Nothing OrElse lauf.IsCompleted
+                         End Function) AndAlso meldung IsNot Nothing
+            meldung.Invoke(New MethodInvoker(AddressOf meldung.Close))
+            geschlossen.Add(meldung)
+        Loop
+        Assert.True(lauf.Wait(TimeSpan.FromSeconds(10)))
+        Return geschlossen.Count
+    End Function
+
     Public Sub Dispose() Implements IDisposable.Dispose
         Run(Sub() Application.ExitThread())
         Try

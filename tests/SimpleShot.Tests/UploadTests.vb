@@ -84,6 +84,11 @@ Public Class UploadTests
                 Assert.Equal(File.ReadAllBytes(pfad), File.ReadAllBytes(Path.Combine(ordner, name)))
             Next
         End Using
+        'Server nicht erreichbar: eine Meldung statt eines Absturzes, und das Bild bleibt frei
+        Dim bild As String = Capture(Sub(f) f.ih_autoup = False)
+        Assert.Equal(1, ui.CloseMessages(Sub() Assert.NotEqual("OK", My.Forms.Form1.Up2IH())))
+        Using New FileStream(bild, FileMode.Open, FileAccess.ReadWrite, FileShare.None)
+        End Using
     End Sub
 
     <Fact>
