@@ -33,7 +33,7 @@ Public Class Form1
     Private Sub Form1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.DoubleClick
         Call ScreenNow()
     End Sub
-    Private Sub OnMouseDown(ByVal Sender As Object, _
+    Private Sub Form1_MouseDown(ByVal Sender As Object, _
           ByVal e As System.Windows.Forms.MouseEventArgs) _
           Handles Me.MouseDown
         If e.Button = Windows.Forms.MouseButtons.Left Then 'If the left mouse button
@@ -44,7 +44,7 @@ Public Class Form1
         CurrentPosition.Y = e.Y 'CurrentPosition.Y equals the position of the mouse.
 
     End Sub
-    Private Sub OnMouseMove(ByVal Sender As Object, _
+    Private Sub Form1_MouseMove(ByVal Sender As Object, _
                    ByVal e As System.Windows.Forms.MouseEventArgs) _
           Handles Me.MouseMove
 
@@ -56,8 +56,8 @@ Public Class Form1
             Case MouseButtons.None
 
         End Select
-    End Sub 'OnMouseMove
-    Private Sub OnMouseUp(ByVal Sender As Object, _
+    End Sub 'Form1_MouseMove
+    Private Sub Form1_MouseUp(ByVal Sender As Object, _
                    ByVal e As System.Windows.Forms.MouseEventArgs) _
           Handles Me.MouseUp
         Me.Cursor = Cursors.Default
