@@ -68,7 +68,6 @@ Public Class Form1
         Dim myrect As System.Drawing.Size
         Dim mygraphic As System.Drawing.Graphics
         Dim mybitmap As System.Drawing.Bitmap
-        Dim path As String = ""
         Dim ende As String = ""
         timedateiname = datetimeform.Label1.Text
 
@@ -110,9 +109,9 @@ Public Class Form1
 
         Catch ex As Exception
             If ex.InnerException IsNot Nothing Then
-                MsgBox(ex.Message.ToString & Chr(13) & Chr(10) & ex.InnerException.ToString)
+                MsgBox(ex.Message & Chr(13) & Chr(10) & ex.InnerException.ToString)
             Else
-                MsgBox(ex.Message.ToString)
+                MsgBox(ex.Message)
             End If
         End Try
         LastScreenName = LastScreenName & ende
@@ -224,7 +223,7 @@ Public Class Form1
     End Sub
     Private Sub ThreadedCheckForUpdates()
         Try
-            Dim version As String = String.Format("{0}", My.Application.Info.Version.ToString)
+            Dim version As String = My.Application.Info.Version.ToString
             Dim request As HttpWebRequest = _
              HttpWebRequest.Create("http://www.shotsite.example/simpleshot/version.php")
             request.Method = "POST"
@@ -244,7 +243,7 @@ Public Class Form1
             'read response
 
             Dim sr As New StreamReader(requestStream)
-            Dim responseString As [String] = sr.ReadToEnd()
+            Dim responseString As String = sr.ReadToEnd()
             sr.Close()
             requestStream.Close()
             response.Close()
@@ -327,7 +326,7 @@ Public Class Form1
             Dim colors() As String = general_color.Split(","c)
             Me.BackColor = System.Drawing.Color.FromArgb(colors(0), colors(1), colors(2))
         Catch ex As Exception
-            MsgBox("Fehler beim laden der Einstellungen: " & Chr(13) & Chr(10) & ex.Message.ToString)
+            MsgBox("Fehler beim laden der Einstellungen: " & Chr(13) & Chr(10) & ex.Message)
         End Try
     End Sub
     Private Sub DesktopToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DesktopToolStripMenuItem.Click
@@ -359,9 +358,7 @@ Public Class Form1
     Sub ScreenNow()
         Opacity = 0
         Me.Cursor = Cursors.WaitCursor
-        Dim time2 As String
-        time2 = System.DateTime.Now.ToString(pic_dateformat)
-        LastScreenName = Replace(pic_filename, "[time]", time2)
+        LastScreenName = Replace(pic_filename, "[time]", System.DateTime.Now.ToString(pic_dateformat))
         LastScreenPath = ScreenToPicture(System.IO.Path.Combine(pic_dir, LastScreenName))
 
     End Sub
@@ -380,7 +377,7 @@ Public Class Form1
             HTTPRequestObject.AllowWriteStreamBuffering = True
             Dim AppReqStream As Stream = HTTPRequestObject.GetRequestStream()
             Dim TheFile(FileStreamObject.Length - 1) As Byte
-            Dim intOffset As Integer = FileStreamObject.Read(TheFile, 0, FileStreamObject.Length)
+            FileStreamObject.Read(TheFile, 0, FileStreamObject.Length)
             AppReqStream.Write(TheFile, 0, FileStreamObject.Length)
             FileStreamObject.Close()
             HTTPRequestObject.GetResponse().Close()
@@ -422,7 +419,7 @@ Public Class Form1
             ReadSettings()
             ForceRefresh()
         Catch ex As Exception
-            MsgBox("Fehler beim laden der Einstellungen: " & Chr(13) & Chr(10) & ex.Message.ToString)
+            MsgBox("Fehler beim laden der Einstellungen: " & Chr(13) & Chr(10) & ex.Message)
         End Try
         If pic_showtime = True Then
             datetimeform.Show()

@@ -19,7 +19,6 @@ Public Class settings
 
     Private Sub PictureBox1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles PictureBox1.Click
         Dim showForm As New ColorDialog
-        Dim tempcol As Color
         With showForm
             ' The dialog always opens on blue, not on the current color. Cancel changes nothing.
             .Color = Color.Blue
@@ -28,18 +27,16 @@ Public Class settings
             .SolidColorOnly = True
         End With
         If showForm.ShowDialog = Windows.Forms.DialogResult.OK Then
-            tempcol = showForm.Color
             PictureBox1.BackColor = showForm.Color
             Form1.BackColor = showForm.Color
             ' This stores the color in the same "R,G,B" text that RefreshSettings splits.
-            general_color.Text = tempcol.R.ToString + "," + tempcol.G.ToString + "," + tempcol.B.ToString
+            general_color.Text = showForm.Color.R.ToString + "," + showForm.Color.G.ToString + "," + showForm.Color.B.ToString
         End If
 
 
     End Sub
     Public Sub RefreshSettings()
         Try
-            Dim form1col As Color
             ' as_waittime only accepts 2000 to 600000. An interval outside that range throws here,
             ' and the Catch then skips loading every field below.
             as_waittime.Value = Form1.Timer1.Interval
@@ -81,13 +78,12 @@ Public Class settings
             ' reported by the Catch.
             general_opa.Value = CInt(Form1.general_opa)
             general_color.Text = Form1.general_color
-            form1col = Color.FromArgb(0, 0, 190)
             ' general_color is expected as "R,G,B", for example "0,0,190". Fewer than three parts,
             ' or a part that is not a number, throws and leaves the preview color unset.
             Dim mycol() As String = Form1.general_color.Split(",")
-            PictureBox1.BackColor = Color.FromArgb(CInt((mycol(0))), CInt((mycol(1))), CInt((mycol(2))))
+            PictureBox1.BackColor = Color.FromArgb(CInt(mycol(0)), CInt(mycol(1)), CInt(mycol(2)))
         Catch ex As Exception
-            MsgBox(ex.Message.ToString)
+            MsgBox(ex.Message)
         End Try
     End Sub
 
@@ -132,7 +128,7 @@ Public Class settings
             ' SelectedPath is preselected only when it lies under the Desktop root. Cancel keeps
             ' pic_dir unchanged.
             .RootFolder = Environment.SpecialFolder.Desktop
-            .SelectedPath = pic_dir.Text.ToString
+            .SelectedPath = pic_dir.Text
             .Description = "Wo sollen die Bilder gespeichert werden?"
         End With
 
