@@ -109,7 +109,7 @@ Public Class Form1
 
         Catch ex As Exception
             If ex.InnerException IsNot Nothing Then
-                MsgBox(ex.Message & Chr(13) & Chr(10) & ex.InnerException.ToString)
+                MsgBox(ex.Message & vbCrLf & ex.InnerException.ToString)
             Else
                 MsgBox(ex.Message)
             End If
@@ -269,11 +269,11 @@ Public Class Form1
                 End If
             End If
         Catch ex As Exception
-            MsgBox("Konnte keine Verbindung zum Internet herstellen." & Chr(13) & Chr(10) & "FTP Funktion deaktiviert." & Chr(13) & Chr(10) & "ImageHoster-Funktion deaktiviert.")
+            MsgBox("Konnte keine Verbindung zum Internet herstellen." & vbCrLf & "FTP Funktion deaktiviert." & vbCrLf & "ImageHoster-Funktion deaktiviert.")
             'disable ftp upload and ih funs
             Me.Invoke(New MethodInvoker(Sub()
-            settings.TabControl1.TabPages.Remove(settings.TabControl1.TabPages(4))
-            settings.TabControl1.TabPages.Remove(settings.TabControl1.TabPages(2))
+            settings.TabControl1.TabPages.Remove(settings.TabPage5)
+            settings.TabControl1.TabPages.Remove(settings.TabPage3)
             ftp_enabled = False
             settings.general_autoup.Enabled = False
             general_autoup = False
@@ -326,7 +326,7 @@ Public Class Form1
             Dim colors() As String = general_color.Split(","c)
             Me.BackColor = System.Drawing.Color.FromArgb(colors(0), colors(1), colors(2))
         Catch ex As Exception
-            MsgBox("Fehler beim laden der Einstellungen: " & Chr(13) & Chr(10) & ex.Message)
+            MsgBox("Fehler beim laden der Einstellungen: " & vbCrLf & ex.Message)
         End Try
     End Sub
     Private Sub DesktopToolStripMenuItem_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles DesktopToolStripMenuItem.Click
@@ -397,7 +397,7 @@ Public Class Form1
             End If
         End If
         Me.Cursor = Cursors.Default
-        NotifyIcon1.BalloonTipText = "Upload zu ImageHostingService erfolgreich:" & Chr(13) & Chr(10) & "http://img.shotsite.example/" & filename
+        NotifyIcon1.BalloonTipText = "Upload zu ImageHostingService erfolgreich:" & vbCrLf & "http://img.shotsite.example/" & filename
         NotifyIcon1.BalloonTipTitle = "Information"
         NotifyIcon1.BalloonTipIcon = ToolTipIcon.Info
         NotifyIcon1.ShowBalloonTip(1000)
@@ -419,7 +419,7 @@ Public Class Form1
             ReadSettings()
             ForceRefresh()
         Catch ex As Exception
-            MsgBox("Fehler beim laden der Einstellungen: " & Chr(13) & Chr(10) & ex.Message)
+            MsgBox("Fehler beim laden der Einstellungen: " & vbCrLf & ex.Message)
         End Try
         If pic_showtime = True Then
             datetimeform.Show()
