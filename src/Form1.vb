@@ -63,7 +63,7 @@ Public Class Form1
         Me.Cursor = Cursors.Default
         MouseButton = MouseButtons.None
     End Sub
-    Function ScreenToPicture(ByVal Location As String) As String
+    Function ScreenToPicture(ByVal dateipfad As String) As String
 
         Dim myrect As System.Drawing.Size
         Dim mygraphic As System.Drawing.Graphics
@@ -87,19 +87,19 @@ Public Class Form1
             'Bildausschnitt in JPG abspeichern
 
             If pic_format = "JPG" Then
-                mybitmap.Save(Location & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
+                mybitmap.Save(dateipfad & ".jpg", System.Drawing.Imaging.ImageFormat.Jpeg)
                 ende = ".jpg"
             ElseIf pic_format = "PNG" Then
-                mybitmap.Save(Location & ".png", System.Drawing.Imaging.ImageFormat.Png)
+                mybitmap.Save(dateipfad & ".png", System.Drawing.Imaging.ImageFormat.Png)
                 ende = ".png"
             ElseIf pic_format = "GIF" Then
-                mybitmap.Save(Location & ".gif", System.Drawing.Imaging.ImageFormat.Gif)
+                mybitmap.Save(dateipfad & ".gif", System.Drawing.Imaging.ImageFormat.Gif)
                 ende = ".gif"
             ElseIf pic_format = "BMP" Then
-                mybitmap.Save(Location & ".bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                mybitmap.Save(dateipfad & ".bmp", System.Drawing.Imaging.ImageFormat.Bmp)
                 ende = ".bmp"
             Else
-                mybitmap.Save(Location & ".bmp", System.Drawing.Imaging.ImageFormat.Bmp)
+                mybitmap.Save(dateipfad & ".bmp", System.Drawing.Imaging.ImageFormat.Bmp)
                 MsgBox("Unülges Bildformat, speichere als BMP...")
                 ende = ".bmp"
             End If
@@ -115,7 +115,7 @@ Public Class Form1
             End If
         End Try
         LastScreenName = LastScreenName & ende
-        LastScreenPath = Location & ende
+        LastScreenPath = dateipfad & ende
         LastScreenExtension = ende
 
         Me.Opacity = general_opa / 100
@@ -127,7 +127,7 @@ Public Class Form1
         If ih_autoup = True AndAlso ende <> "" Then
             Timer3.Enabled = True
         End If
-        Return Location & ende
+        Return dateipfad & ende
     End Function
 
     Private Sub Form1_Move(ByVal sender As Object, ByVal e As System.EventArgs) Handles Me.Move
